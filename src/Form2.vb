@@ -623,8 +623,6 @@ Public Class Form2
             Form1.Pic02.Image = ImsPiezas.Images(COL)
             Form1.Pic06.Image = ImsPiezas.Images(COL)
             Form1.Pic07.Image = ImsPiezas.Images(COL)
-            Form1.Pic09.Image = ImsPiezas.Images(COL)
-            Form1.Pic10.Image = ImsPiezas.Images(COL)
         End If
         If N = 10 Then
             Form1.Pic03.Image = ImsPiezas.Images(COL)
@@ -714,8 +712,6 @@ Public Class Form2
             Form1.Pic14.Image = ImsPiezas.Images(COL)
             Form1.Pic18.Image = ImsPiezas.Images(COL)
             Form1.Pic19.Image = ImsPiezas.Images(COL)
-            Form1.Pic21.Image = ImsPiezas.Images(COL)
-            Form1.Pic22.Image = ImsPiezas.Images(COL)
         End If
         If N = 10 Then
             Form1.Pic15.Image = ImsPiezas.Images(COL)
