@@ -16,8 +16,9 @@ Module Programa
 
     Sub EnHilo(ByVal cuerpo As Action)
         Fallo = Nothing
-        ' Module1's options as Form1's menus start them.
+        ' Module1's options as Form1's menus start them, and no score file yet.
         TipJ = 2 : Fondo = 1 : Inc = 0 : SoFX = True : SoMU = True : Music = 0
+        IO.File.Delete(Application.StartupPath + "\CreaTetri2.dat")
         Dim hilo As New Threading.Thread(Sub()
                                              Try
                                                  cuerpo()
@@ -30,19 +31,19 @@ Module Programa
                                          End Sub) With {.IsBackground = True}
         hilo.SetApartmentState(Threading.ApartmentState.STA)
         hilo.Start()
-        Assert.True(hilo.Join(300000), "La prueba no terminó")
+        Assert.True(hilo.Join(60000), "La prueba no terminó")
         If Fallo IsNot Nothing Then Fallo.Throw()
     End Sub
 
     ''' <summary>
-    ''' Calls accion with the next form that opens; a failure is kept for EnHilo and the form is
-    ''' closed so that the program goes on.
+    ''' Calls accion with the next form that opens modally; a failure is kept for EnHilo and the
+    ''' form is closed so that the program goes on.
     ''' </summary>
     Sub AlAbrir(ByVal accion As Action(Of Form))
         Dim vistos As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
         Dim reloj As New Timer With {.Interval = 100}
         AddHandler reloj.Tick, Sub()
-                                   Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso Not vistos.Contains(x))
+                                   Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not vistos.Contains(x))
                                    If f Is Nothing Then Return
                                    reloj.Dispose()
                                    Try
