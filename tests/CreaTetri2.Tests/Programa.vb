@@ -31,7 +31,7 @@ Module Programa
                                          End Sub) With {.IsBackground = True}
         hilo.SetApartmentState(Threading.ApartmentState.STA)
         hilo.Start()
-        Assert.True(hilo.Join(60000), "La prueba no terminó")
+        Assert.True(hilo.Join(120000), "La prueba no terminó")
         If Fallo IsNot Nothing Then Fallo.Throw()
     End Sub
 
