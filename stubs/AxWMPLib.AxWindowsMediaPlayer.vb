@@ -11,7 +11,6 @@ Namespace AxWMPLib
         ''' </summary>
         Public Event PlayStateChange(ByVal sender As Object, ByVal e As _WMPOCXEvents_PlayStateChangeEvent)
         Private Pista As String
-        Private ReadOnly Mandos As New Controles(Me)
 
         Public Property OcxState As AxHost.State
 
@@ -24,18 +23,21 @@ Namespace AxWMPLib
             End Get
             Set(ByVal value As String)
                 Pista = value
-                Estado(3)
+                RaiseEvent PlayStateChange(Me, New _WMPOCXEvents_PlayStateChangeEvent(3))
             End Set
         End Property
 
-        Public ReadOnly Property Ctlcontrols As Controles
+        ''' <summary>
+        ''' The playing controls, which here are the player itself.
+        ''' </summary>
+        Public ReadOnly Property Ctlcontrols As AxWindowsMediaPlayer
             Get
-                Return Mandos
+                Return Me
             End Get
         End Property
 
-        Private Sub Estado(ByVal Nuevo As Integer)
-            RaiseEvent PlayStateChange(Me, New _WMPOCXEvents_PlayStateChangeEvent(Nuevo))
+        Public Sub [stop]()
+            RaiseEvent PlayStateChange(Me, New _WMPOCXEvents_PlayStateChangeEvent(1))
         End Sub
 
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
@@ -43,18 +45,6 @@ Namespace AxWMPLib
 
         Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
         End Sub
-
-        Public Class Controles
-            Private ReadOnly Reproductor As AxWindowsMediaPlayer
-
-            Friend Sub New(ByVal Reproductor As AxWindowsMediaPlayer)
-                Me.Reproductor = Reproductor
-            End Sub
-
-            Public Sub [stop]()
-                Reproductor.Estado(1)
-            End Sub
-        End Class
     End Class
 
     Public Class _WMPOCXEvents_PlayStateChangeEvent
