@@ -114,7 +114,7 @@ Public Class Menus
                                    f4.BtnOpcion.PerformClick()
                                    vistas.Add(Vista(f4))
                                    f4.BtnCerrar.PerformClick()
-                               End Sub)
+                               End Sub, Formularios.Form4)
                        menu.PerformClick()
                        Assert.Equal(If(menu Is f1.MnuAyudaComo, {"Como jugar", "Teclas"}, {"Teclas", "Como jugar"}), vistas)
                    Next

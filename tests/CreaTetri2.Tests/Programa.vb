@@ -31,20 +31,28 @@ Module Programa
                                          End Sub) With {.IsBackground = True}
         hilo.SetApartmentState(Threading.ApartmentState.STA)
         hilo.Start()
-        Assert.True(hilo.Join(120000), "La prueba no terminó")
+        Assert.True(hilo.Join(120000), "La prueba no terminó. " & Fallo?.SourceException.ToString())
         If Fallo IsNot Nothing Then Fallo.Throw()
     End Sub
 
     ''' <summary>
-    ''' Calls accion with the next form that opens modally; a failure is kept for EnHilo and the
-    ''' form is closed so that the program goes on.
+    ''' Calls accion with the next form that opens modally, or once forma has loaded again where
+    ''' it is given (a form shown before can still look open when it is shown anew); a failure is
+    ''' kept for EnHilo and the form is closed so that the program goes on.
     ''' </summary>
-    Sub AlAbrir(ByVal accion As Action(Of Form))
+    Sub AlAbrir(ByVal accion As Action(Of Form), Optional ByVal forma As Form = Nothing)
         Dim vistos As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim cargada As Form = Nothing
+        If forma IsNot Nothing Then AddHandler forma.Load, Sub() cargada = forma
         Dim reloj As New Timer With {.Interval = 100}
         AddHandler reloj.Tick, Sub()
-                                   Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not vistos.Contains(x))
+                                   Dim f As Form = cargada
+                                   If forma Is Nothing Then f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not vistos.Contains(x))
                                    If f Is Nothing Then Return
+                                   ' Mono closes no form while another modal one is the active form:
+                                   ' as a user does, act once the window has the focus.
+                                   Dim activa As Form = Form.ActiveForm
+                                   If activa IsNot Nothing AndAlso activa IsNot f AndAlso activa.Modal Then f.Activate() : Return
                                    reloj.Dispose()
                                    Try
                                        accion(f)
@@ -95,7 +103,7 @@ Module Programa
                     b.TmrTetri.Enabled = False
                     enJuego(b)
                     Tecla(b, Keys.Escape)
-                End Sub)
+                End Sub, Formularios.Form2)
         f1.MnuInicioJugar.PerformClick()
     End Sub
 
