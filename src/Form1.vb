@@ -58,7 +58,7 @@ Public Class Form1
                 ' Centres the combined width of board and this form, with the board on the left.
                 Form2.Location = New Point((Screen.PrimaryScreen.WorkingArea.Width - Form2.Width - Me.Width) \ 2,
                                       (Screen.PrimaryScreen.WorkingArea.Height - AF) \ 2)
-                Me.Location = New Point((Form2.Location.X) + TAM * COLU + 10, Form2.Location.Y)
+                Me.Location = New Point((Form2.Location.X) + TAM * COLU + COLU, Form2.Location.Y)
                 ' Score panels are hidden before the board opens. ShowDialog blocks here until the
                 ' board closes.
                 Panel3.Visible = False : Panel4.Visible = False : Panel5.Visible = False : Panel6.Visible = False

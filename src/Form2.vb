@@ -66,7 +66,7 @@ Public Class Form2
         Conta = 0 'Líneas
         SpdV = 1
         Bar = 0
-        SWMusi = True
+        SWMusi = False
         Scr = 0
         Men = True 'Mensaje nuevo Nivel
         Speed = 850
@@ -759,8 +759,8 @@ Public Class Form2
         Dim A, B As Int16
         Dim C, D As Integer
         Randomize()
-        ' D is the gap column in the new bottom row. It ranges from 0 to COLU - 2.
-        D = Int(Rnd() * (COLU - 1)) + 0
+        ' D is the gap column in the new bottom row. It ranges from 0 to COLU - 1.
+        D = Int(Rnd() * COLU) + 0
         ' Rows 10 and below move up one row, so row 9 is overwritten. Callers only do this while
         ' Tablero_Peligro1 finds rows 6-9 empty, so no filled cell is lost.
         For A = 10 To FILA - 1

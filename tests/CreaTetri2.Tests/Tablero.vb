@@ -9,7 +9,7 @@ Public Class Tablero
                    AlAbrir(Sub(f)
                                abierto = f
                                Assert.Equal(New Size(20 * 12 + 12, 20 * 25 + 25), f.ClientSize)
-                               Assert.Equal(f.Left + 20 * 12 + 10, f1.Left)
+                               Assert.Equal(f.Right, f1.Left)
                                Tecla(f, Keys.Escape)
                            End Sub)
                    f1.MnuInicioJugar.PerformClick()
@@ -206,6 +206,14 @@ Public Class Tablero
                              Assert.Equal(9, Enumerable.Range(0, COLU).Count(Function(x) Celdas(b)(x, FILA - 1).Tag = 7))
                              Assert.Equal(0, Celdas(b)(0, FILA - 2).Tag)
                              Assert.Equal("7:9", Plata(b))
+                             ' The gap may fall in any column, the last one too.
+                             SoFX = False
+                             Dim huecos As New HashSet(Of Integer)
+                             For i As Integer = 1 To 200
+                                 Protegido(GetType(Form2), "Barrita_jodejode").Invoke(b, Nothing)
+                                 huecos.Add(Enumerable.Range(0, COLU).First(Function(x) Celdas(b)(x, FILA - 1).Tag = -1))
+                             Next
+                             Assert.Contains(COLU - 1, huecos)
                          End Sub)
                End Sub)
     End Sub
@@ -276,6 +284,14 @@ Public Class Tablero
                                  Tic(b.TmrTetri)
                                  Assert.Equal(If(activo, "Music\Tetris2.mid", "Music\Tetris1.mid"), b.ocxMJuego.URL)
                              Next
+                         End Sub)
+                   ' A game begun with the music off starts it on the tick after M.
+                   Formularios.Form1.MnuMusic.PerformClick()
+                   Jugar(Function(f1) f1.MnuJuegosLineas,
+                         Sub(b)
+                             Tecla(b, Keys.M)
+                             Tic(b.TmrTetri)
+                             Assert.Equal("Music\Tetris3.mid", b.ocxMJuego.URL)
                          End Sub)
                End Sub)
     End Sub
