@@ -27,7 +27,7 @@ Partial Class Form4
         Me.LblNota2 = New System.Windows.Forms.Label()
         Me.LblNota3 = New System.Windows.Forms.Label()
         Me.LblNota4 = New System.Windows.Forms.Label()
-        Me.KblCanal = New System.Windows.Forms.LinkLabel()
+        Me.LblCanal = New System.Windows.Forms.LinkLabel()
         Me.BtnCerrar = New System.Windows.Forms.Button()
         Me.BtnOpcion = New System.Windows.Forms.Button()
         Me.PicTeclas = New System.Windows.Forms.PictureBox()
@@ -80,18 +80,18 @@ Partial Class Form4
         Me.LblNota4.TabIndex = 3
         Me.LblNota4.Text = "GRACIAS por jugar, se agradecen comentarios, like y suscripción en mi" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "página YouTube. Hacer link en el enlace."
         '
-        'KblCanal
+        'LblCanal
         '
-        Me.KblCanal.AutoSize = True
-        Me.KblCanal.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KblCanal.LinkColor = System.Drawing.Color.LightSkyBlue
-        Me.KblCanal.Location = New System.Drawing.Point(327, 442)
-        Me.KblCanal.Name = "KblCanal"
-        Me.KblCanal.Size = New System.Drawing.Size(122, 18)
-        Me.KblCanal.TabIndex = 4
-        Me.KblCanal.TabStop = True
-        Me.KblCanal.Text = "Canal YouTube"
-        Me.KblCanal.VisitedLinkColor = System.Drawing.Color.DarkMagenta
+        Me.LblCanal.AutoSize = True
+        Me.LblCanal.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblCanal.LinkColor = System.Drawing.Color.LightSkyBlue
+        Me.LblCanal.Location = New System.Drawing.Point(327, 442)
+        Me.LblCanal.Name = "LblCanal"
+        Me.LblCanal.Size = New System.Drawing.Size(122, 18)
+        Me.LblCanal.TabIndex = 4
+        Me.LblCanal.TabStop = True
+        Me.LblCanal.Text = "Canal YouTube"
+        Me.LblCanal.VisitedLinkColor = System.Drawing.Color.DarkMagenta
         '
         'BtnCerrar
         '
@@ -148,7 +148,7 @@ Partial Class Form4
         Me.Controls.Add(Me.PicTeclas)
         Me.Controls.Add(Me.BtnOpcion)
         Me.Controls.Add(Me.BtnCerrar)
-        Me.Controls.Add(Me.KblCanal)
+        Me.Controls.Add(Me.LblCanal)
         Me.Controls.Add(Me.LblNota4)
         Me.Controls.Add(Me.LblNota3)
         Me.Controls.Add(Me.LblNota2)
@@ -168,7 +168,7 @@ Partial Class Form4
     Friend WithEvents LblNota2 As System.Windows.Forms.Label
     Friend WithEvents LblNota3 As System.Windows.Forms.Label
     Friend WithEvents LblNota4 As System.Windows.Forms.Label
-    Friend WithEvents KblCanal As System.Windows.Forms.LinkLabel
+    Friend WithEvents LblCanal As System.Windows.Forms.LinkLabel
     Friend WithEvents BtnCerrar As System.Windows.Forms.Button
     Friend WithEvents BtnOpcion As System.Windows.Forms.Button
     Friend WithEvents PicTeclas As System.Windows.Forms.PictureBox

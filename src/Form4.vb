@@ -1,8 +1,8 @@
 Public Class Form4
 
-    Private Sub KblCanal_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles KblCanal.LinkClicked
+    Private Sub LblCanal_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LblCanal.LinkClicked
         ' Set before opening the browser, so the link shows as visited even if opening fails.
-        KblCanal.LinkVisited = True
+        LblCanal.LinkVisited = True
         Try
             System.Diagnostics.Process.Start("https://www.videochannel.example/creator")
         Catch ex As System.Exception
@@ -10,20 +10,20 @@ Public Class Form4
         End Try
     End Sub
 
-    Private Sub KblCanal_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles KblCanal.MouseEnter
-        KblCanal.LinkColor = Color.Yellow
+    Private Sub LblCanal_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblCanal.MouseEnter
+        LblCanal.LinkColor = Color.Yellow
     End Sub
 
-    Private Sub KblCanal_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles KblCanal.MouseLeave
+    Private Sub LblCanal_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblCanal.MouseLeave
         ' Must match the LinkColor set in the designer.
-        KblCanal.LinkColor = Color.LightSkyBlue
+        LblCanal.LinkColor = Color.LightSkyBlue
     End Sub
 
     ''' <summary>
     ''' Clears the visited colour in case this instance is shown again.
     ''' </summary>
     Private Sub Form4_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        KblCanal.LinkVisited = False
+        LblCanal.LinkVisited = False
     End Sub
 
     ''' <summary>

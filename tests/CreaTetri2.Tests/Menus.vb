@@ -136,8 +136,8 @@ Public Class Menus
                    AlAbrir(Sub(f)
                                Dim f4 As Form4 = f
                                AlAbrir(anotar)
-                               Protegido(GetType(LinkLabel), "OnLinkClicked").Invoke(f4.KblCanal, {New LinkLabelLinkClickedEventArgs(f4.KblCanal.Links(0))})
-                               Assert.True(f4.KblCanal.LinkVisited)
+                               Protegido(GetType(LinkLabel), "OnLinkClicked").Invoke(f4.LblCanal, {New LinkLabelLinkClickedEventArgs(f4.LblCanal.Links(0))})
+                               Assert.True(f4.LblCanal.LinkVisited)
                                f4.Close()
                            End Sub)
                    f1.MnuAyudaComo.PerformClick()
