@@ -214,16 +214,16 @@ Module Module1
     ''' loading.
     ''' </summary>
     Public Sub Crear_ArchivoScore()
-        Dim ausa As IO.Stream
-        ausa = IO.File.Open(Application.StartupPath + "\CreaTetri2.dat", IO.FileMode.Create, IO.FileAccess.Write)
-        Using wr As New IO.BinaryWriter(ausa)
+        Dim Archivo As IO.Stream
+        Archivo = IO.File.Open(Application.StartupPath + "\CreaTetri2.dat", IO.FileMode.Create, IO.FileAccess.Write)
+        Using wr As New IO.BinaryWriter(Archivo)
             For i As Int16 = 0 To 23
                 wr.Write(APuntos(i)) : wr.Write(ALineas(i))
                 ' BinaryWriter throws on a Nothing string, so every Ini entry must be set before
                 ' saving. Nothing is caught here, so file errors reach the caller.
                 wr.Write(Vel(i)) : wr.Write(Ini(i))
             Next i
-            wr.Close() : ausa.Close()
+            wr.Close() : Archivo.Close()
         End Using
     End Sub
     Public Sub Asignar_ArrayEtiquetas()
@@ -262,15 +262,15 @@ Module Module1
     ''' </summary>
     Public Sub Leer_ArchivoScore()
         Try
-            Dim ausa As IO.Stream
+            Dim Archivo As IO.Stream
             ' FileMode.Open throws when the file is absent, before any row is changed.
-            ausa = IO.File.Open(Application.StartupPath + "\CreaTetri2.dat", IO.FileMode.Open, IO.FileAccess.Read)
-            Using wr As New IO.BinaryReader(ausa)
+            Archivo = IO.File.Open(Application.StartupPath + "\CreaTetri2.dat", IO.FileMode.Open, IO.FileAccess.Read)
+            Using rd As New IO.BinaryReader(Archivo)
                 For i As Int16 = 0 To 23
-                    APuntos(i) = wr.ReadInt32() : ALineas(i) = wr.ReadInt32()
-                    Vel(i) = wr.ReadInt16() : Ini(i) = wr.ReadString()
+                    APuntos(i) = rd.ReadInt32() : ALineas(i) = rd.ReadInt32()
+                    Vel(i) = rd.ReadInt16() : Ini(i) = rd.ReadString()
                 Next i
-                wr.Close() : ausa.Close()
+                rd.Close() : Archivo.Close()
             End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "CreaTetris 2. ERROR")
