@@ -7,7 +7,7 @@ Public Class Form2
     Dim NumP As Integer 'NUMERO Pieza
     Dim NumS As Integer 'NUMERO Siguien 
     Dim NumSS As Integer 'NUMERO SgteSgte
-    Dim GO As Boolean 'GAME OVER
+    Dim GO As Boolean 'JUEGO EN MARCHA (False en pausa, mensaje o GAME OVER)
     Dim SWC As Boolean 'SWITCH lateral
     Dim SWT As Boolean 'SWITCH TOPE
     Dim Te As Char = "" 'SWITCH
